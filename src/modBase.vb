@@ -41,6 +41,22 @@ Partial Module modBase
     End Sub
 #End Region
 
+#Region "单词识别"
+    ''' <summary>
+    ''' Sets WordFlag True when str is one kanji (a CJK ideograph) and False for anything else:
+    ''' kana, 々, Latin letters, digits, punctuation and brackets. Callers gather runs of such
+    ''' characters into one word.
+    ''' </summary>
+    Public Sub Base_WordFlag(ByVal str As String)
+        Select Case str
+            Case ChrW(&H3400) To ChrW(&H4DBF), ChrW(&H4E00) To ChrW(&H9FFF), ChrW(&HF900) To ChrW(&HFAFF)
+                WordFlag = True
+            Case Else
+                WordFlag = False
+        End Select
+    End Sub
+#End Region
+
 #Region "单个字符平假转换（查表法）"
     ''' <summary>
     ''' Converts one hiragana character to katakana. The result is not returned; it is written to

@@ -1,0 +1,40 @@
+''' <summary>
+''' Gives each test the main window as the program's own code reaches it (the default instance)
+''' and a fresh folder for the files it writes.
+''' </summary>
+<Collection("form")>
+Public MustInherit Class FormFixture
+    Implements IDisposable
+
+    Protected ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+
+    Protected ReadOnly Property Main As frmMain
+        Get
+            Return Global.LRC仮名工具.My.MyProject.Forms.frmMain
+        End Get
+    End Property
+
+    Public Sub New()
+        Directory.CreateDirectory(Dir)
+    End Sub
+
+    Protected Function WriteFile(ByVal name As String, ByVal text As String) As String
+        Dim p As String = Path.Combine(Dir, name)
+        File.WriteAllText(p, text)
+        Return p
+    End Function
+
+    ''' <summary>Clicks a button as a user would, even while the window is not shown.</summary>
+    Protected Shared Sub Click(ByVal btn As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(btn, {EventArgs.Empty})
+    End Sub
+
+    Protected Shared Function Items(ByVal lst As ListBox) As String()
+        Return lst.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Global.LRC仮名工具.My.MyProject.Forms.frmMain = Nothing
+        Directory.Delete(Dir, True)
+    End Sub
+End Class
