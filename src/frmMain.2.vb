@@ -530,7 +530,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_StyleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.StyleChanged
-        frmSplashScreen.Dispose()
+        If Opacity = 1 Then frmSplashScreen.Dispose()
     End Sub
 
 

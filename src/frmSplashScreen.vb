@@ -7,7 +7,9 @@ Public NotInheritable Class frmSplashScreen
             Me.Show()
             Me.tmrOpen.Enabled = False
             Me.tmrOpen.Dispose()
-            ' Paint now; the table loads below block the UI thread.
+            ' Paint now; the table loads below block the UI thread. Under Mono the window is mapped
+            ' only once its events are pumped, so they are pumped before the paint.
+            Application.DoEvents()
             Me.Refresh()
             Call Base_HanZiZhuYin("")
             Call Base_FanTiZi("")
