@@ -54,6 +54,7 @@ Partial Public Class frmMain
         '标题-------------------------------------
         Me.Text = ("♠L♣R♥C♦ ♪Kana♫ Tools‼ - belvaza")
         TabDebug.Text = "ヒストリー"
+        If My.Application.CommandLineArgs.Contains("/debug") Then Debug_Load(Me)
         ' Outside debug mode the history tab lists Readme.txt one line per item. The file is
         ' decoded as GB2312, so a readme saved in another encoding shows garbled.
         If DebugModel = False Then       '调试模式-----------------------------

@@ -33,7 +33,7 @@ Public MustInherit Class FormFixture
         Return lst.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         Global.LRC仮名工具.My.MyProject.Forms.frmMain = Nothing
         Directory.Delete(Dir, True)
     End Sub
