@@ -845,7 +845,7 @@ Module modDebug
             List.BeginUpdate()
             Do Until EOF(21)
                 strLnIp = LineInput(21)
-                If frm.pbr.Value < intFnLen Then
+                If Seek(21) <= intFnLen Then
                     frm.pbr.Value = Int(Seek(21) / intFnLen * 100)
                 End If
                 List.Items.Add(strLnIp)

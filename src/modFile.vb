@@ -34,7 +34,7 @@ Module modFile
                 Do While Not EOF(3)
                     Str = LineInput(3)
 
-                    If .pbr.Value < ReadCountMax Then
+                    If Seek(3) <= ReadCountMax Then
                         ' Seek is read after LineInput, so it includes the bytes of this line. For
                         ' a 3000-byte file read up to byte 1500, Seek is 1501 and the bar shows
                         ' Int(50.03) = 50.
@@ -146,7 +146,7 @@ Module modFile
                 .tslInfo.Text = "打开文件."
                 Do While Not EOF(1)
                     Str = LineInput(1)
-                    If .pbr.Value < ReadCountMax Then
+                    If Seek(1) <= ReadCountMax Then
                         .pbr.Value = Int(Seek(1) / ReadCountMax * 100)
                         If FileReadflag = True Then
                             ReadCount += 1
@@ -232,7 +232,7 @@ Module modFile
                 Do While Not EOF(6)
                     Str = LineInput(6)
 
-                    If .pbr.Value < ReadCountMax Then
+                    If Seek(6) <= ReadCountMax Then
                         .pbr.Value = Int(Seek(6) / ReadCountMax * 100)
                         If FileReadflag = True Then
                             ReadCount += 1
@@ -326,7 +326,7 @@ Module modFile
                 Do While Not EOF(7)
                     Str = LineInput(7)
 
-                    If .pbr.Value < ReadCountMax Then
+                    If Seek(7) <= ReadCountMax Then
                         .pbr.Value = Int(Seek(7) / ReadCountMax * 100)
                     End If
 
@@ -402,7 +402,7 @@ Module modFile
                 Do While Not EOF(10)
                     Str = LineInput(10)
 
-                    If .pbr.Value < ReadCountMax Then
+                    If Seek(10) <= ReadCountMax Then
                         .pbr.Value = Int(Seek(10) / ReadCountMax * 100)
                         If FileReadflag = True Then
                             ReadCount += 1

@@ -8,6 +8,17 @@ Public MustInherit Class FormFixture
 
     Protected ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
 
+    ''' <summary>The texts of the message boxes the code showed; each is closed as soon as it opens.</summary>
+    Protected ReadOnly Messages As New List(Of String)
+    Private WithEvents Closer As New Timer With {.Interval = 50, .Enabled = True}
+
+    Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
+        For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.GetType.Name = "MessageBoxForm").ToArray
+            Messages.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f)))
+            f.Close()
+        Next
+    End Sub
+
     Protected ReadOnly Property Main As frmMain
         Get
             Return Global.LRC仮名工具.My.MyProject.Forms.frmMain
@@ -34,6 +45,7 @@ Public MustInherit Class FormFixture
     End Function
 
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        Closer.Dispose()
         Global.LRC仮名工具.My.MyProject.Forms.frmMain = Nothing
         Directory.Delete(Dir, True)
     End Sub
