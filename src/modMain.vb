@@ -929,15 +929,16 @@ Module modMain
     End Function
 
     ''' <summary>
-    ''' Splits a .lrc or .txt path at its last "\". Example: "f:\songs\a\test.lrc" with ComPath
-    ''' "f:\songs" gives FileName "test", FilePath "f:\songs\a\" and FileDir "\a\". Another suffix,
-    ''' or a path without "\", leaves the fields unchanged.
+    ''' Splits a .lrc, .txt or .rtf path (any case) at its last "\" or the machine's own path
+    ''' separator. Example: "f:\songs\a\test.lrc" with ComPath "f:\songs" gives FileName "test",
+    ''' FilePath "f:\songs\a\" and FileDir "\a\". Another suffix, or a path without a separator,
+    ''' leaves the fields unchanged.
     ''' </summary>
     Public Sub FileNameAnalyse(ByVal path As String, ByVal ComPath As String)
-        If Strings.Right(path, 4) = ".lrc" Or Strings.Right(path, 4) = ".txt" Then
+        If LCase(Strings.Right(path, 4)) = ".lrc" Or LCase(Strings.Right(path, 4)) = ".txt" Or LCase(Strings.Right(path, 4)) = ".rtf" Then
             Dim i As Integer = path.Length
             For x = i To 1 Step -1
-                If (Mid(path, x, 1) = "\") Then
+                If (Mid(path, x, 1) = "\" Or Mid(path, x, 1) = IO.Path.DirectorySeparatorChar) Then
                     FileName = Right(path, Len(path) - x)   '返回窗体二的歌曲名  
                     FileName = Left(FileName, Len(FileName) - 4)   '取歌名  
                     FilePath = Left(path, x)     '返回窗体二的文件夹 
@@ -952,7 +953,8 @@ Module modMain
     End Sub
 
     ''' <summary>
-    ''' Splits path at the last "\" and the name at its last ".", keeping the dot in FileSuffix.
+    ''' Splits path at the last "\" or the machine's own path separator and the name at its last
+    ''' ".", keeping the dot in FileSuffix.
     ''' Example: "f:\a\test.lrc" gives FilePath "f:\a\", FileName "test", FileSuffix ".lrc".
     ''' </summary>
     Public Sub FileNameRevise(ByVal path As String)
@@ -960,11 +962,12 @@ Module modMain
         Dim intB As Integer
         Dim intLen As Integer = path.Length
         For intA = intLen To 1 Step -1
-            If Mid(path, intA, 1) = "\" Then
+            If Mid(path, intA, 1) = "\" Or Mid(path, intA, 1) = IO.Path.DirectorySeparatorChar Then
                 FileName = Right(path, Len(path) - intA)   '返回窗体二的歌曲名  
                 FilePath = Left(path, intA)     '返回窗体二的文件夹
-                ' A name without "." stays whole in FileName and leaves FileSuffix as it was. A
-                ' path without "\" changes nothing.
+                ' A name without "." stays whole in FileName and has no suffix. A path without a
+                ' separator changes nothing.
+                FileSuffix = ""
                 For intB = FileName.Length To 1 Step -1
                     If Mid(FileName, intB, 1) = "." Then
                         FileSuffix = Right(FileName, Len(FileName) - intB + 1)     '返回文件后缀

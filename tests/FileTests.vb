@@ -18,4 +18,35 @@ Public Class FileTests
             Assert.Equal(lines, Items(lst))
         Next
     End Sub
+
+    <Fact>
+    Public Sub TextSave_WritesStarNameBesideTheSource()
+        Dim src As String = WriteFile("song.lrc", "[00:01.00]君の声")
+        Main.txtTextPath.Text = src
+        FileTextOpen(src, Main)
+        Click(Main.btnTextChange)
+        Click(Main.btnTextSave)
+        Dim saved As String = Path.Combine(Dir, "★song.txt")
+        Assert.Equal({"[00:01.00]君の声"}, File.ReadAllLines(saved))
+        Assert.Equal("文件保存在" & saved, Messages.Single)
+    End Sub
+
+    <Fact>
+    Public Sub FileNameAnalyse_TakesEveryOpenedSuffixInAnyCase()
+        FileNameAnalyse("/music/first.lrc", "")
+        FileNameAnalyse("/music/a/SONG.LRC", "")
+        Assert.Equal({"SONG", "/music/a/", "\"}, {FileName, FilePath, FileDir})
+        FileNameAnalyse("/music/b/poem.rtf", "/music")
+        Assert.Equal({"poem", "/music/b/", "/b/"}, {FileName, FilePath, FileDir})
+        FileNameAnalyse("/music/c/cover.jpg", "")
+        Assert.Equal("poem", FileName)
+    End Sub
+
+    <Fact>
+    Public Sub FileNameRevise_SplitsSuffixAndANameWithoutDotHasNone()
+        FileNameRevise("/music/a.b.lrc")
+        Assert.Equal({"/music/", "a.b", ".lrc"}, {FilePath, FileName, FileSuffix})
+        FileNameRevise("/music/README")
+        Assert.Equal({"/music/", "README", ""}, {FilePath, FileName, FileSuffix})
+    End Sub
 End Class
