@@ -153,7 +153,9 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub rtxtZYtext_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rtxtZYtext.SelectionChanged
+    ' Mono's RichTextBox raises no SelectionChanged for a selection made with the mouse or the
+    ' keyboard, so MouseUp and KeyUp run this too.
+    Private Sub rtxtZYtext_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rtxtZYtext.SelectionChanged, rtxtZYtext.MouseUp, rtxtZYtext.KeyUp
         AutoZYFlag = False
         zyStrX = rtxtZYtext.SelectionStart
         zyStrY = rtxtZYtext.SelectedText.Length

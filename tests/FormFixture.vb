@@ -37,7 +37,12 @@ Public MustInherit Class FormFixture
 
     ''' <summary>Clicks a button as a user would, even while the window is not shown.</summary>
     Protected Shared Sub Click(ByVal btn As Button)
-        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(btn, {EventArgs.Empty})
+        Raise(btn, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Raises a control's event through its On... method, as the toolkit does.</summary>
+    Protected Shared Sub Raise(ByVal ctl As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        ctl.GetType.GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {e})
     End Sub
 
     Protected Shared Function Items(ByVal lst As ListBox) As String()
