@@ -260,7 +260,7 @@ Partial Module modBase
                                                     ' "の|う|た", which is read as "u".
                                                     strNext = strWordLastOne & "|" & lrc & "|" & strWordNextOne
                                                     Select Case strNext
-                                                        Case "の|う|た", "ノ|ウ|た"
+                                                        Case "の|う|た", "ノ|ウ|タ"
                                                             strJapen = "u"
                                                             strRev = "{u}"
                                                         Case Else

@@ -340,15 +340,17 @@ Module modDebug
                         ' loop at once and adds nothing.
                         Do Until intFm = strTk.Length
                             Call Base_GeneralWord(Mid(strTk, intFm + 1, 1))
+                            ' Kept apart, because the inner lookups below replace strGW.
+                            Dim strGWOuter As Array = modDataCommon.strGW
 
-                            For intK = 0 To modDataCommon.strGW.Length - 1 Step 1
+                            For intK = 0 To strGWOuter.Length - 1 Step 1
                                 If intFm + 1 = 1 Then
-                                    strTm = modDataCommon.strGW(intK) & Mid(strTk, intFm + 1 + 1)
+                                    strTm = strGWOuter(intK) & Mid(strTk, intFm + 1 + 1)
                                 Else
                                     ' strTm is the token with the character at position intFm + 1
                                     ' swapped for the variant; for "abc", position 2 and variant
                                     ' "x" give "axc".
-                                    strTm = Left(strTk, intFm + 1 - 1) & modDataCommon.strGW(intK) & Mid(strTk, intFm + 1 + 1)
+                                    strTm = Left(strTk, intFm + 1 - 1) & strGWOuter(intK) & Mid(strTk, intFm + 1 + 1)
                                 End If
 
                                 ' Walks every position of strTm. At the replaced position, strTm

@@ -59,8 +59,8 @@ Public Class DebugToolTests
 
     <Fact>
     Public Sub GeneralWordProduce_WritesCaseLineWithVariants()
-        Dim r = Run(Main.rbDebugGeneralProduce, "", "才")
-        Assert.Equal({"Case " & vbTab & "纔" & vbTab & "," & vbTab & "才" & vbTab & ": strTG= New String() {" & vbTab & "才" & vbTab & "}'"}, r.Values.Single)
+        Dim r = Run(Main.rbDebugGeneralProduce, "", "闇夜")
+        Assert.Equal({"Case " & vbTab & "暗夜" & vbTab & "," & vbTab & "闇夜" & vbTab & ": strTG= New String() {" & vbTab & "闇夜" & vbTab & "}'"}, r.Values.Single)
     End Sub
 
     <Fact>
