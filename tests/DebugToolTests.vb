@@ -22,14 +22,7 @@ Public Class DebugToolTests
         Main.lstDebugFilelist.Items.Clear()
         Main.lstDebugFilelist.Items.Add(WriteFile("list.txt", list))
         rb.Checked = True
-        Dim before = Directory.GetFiles(Application.StartupPath, "*.txt")
-        Click(Main.btnDebugAnalysis)
-        Dim result As New Dictionary(Of String, String())
-        For Each f In Directory.GetFiles(Application.StartupPath, "*.txt").Except(before)
-            result(Path.GetFileName(f)) = File.ReadAllLines(f)
-            File.Delete(f)
-        Next
-        Return result
+        Return MadeInProgramFolder(Sub() Click(Main.btnDebugAnalysis)).ToDictionary(Function(f) Path.GetFileName(f), Function(f) File.ReadAllLines(f))
     End Function
 
     <Fact>

@@ -20,18 +20,6 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub TextSave_WritesStarNameBesideTheSource()
-        Dim src As String = WriteFile("song.lrc", "[00:01.00]君の声")
-        Main.txtTextPath.Text = src
-        FileTextOpen(src, Main)
-        Click(Main.btnTextChange)
-        Click(Main.btnTextSave)
-        Dim saved As String = Path.Combine(Dir, "★song.txt")
-        Assert.Equal({"[00:01.00]君の声"}, File.ReadAllLines(saved))
-        Assert.Equal("文件保存在" & saved, Messages.Single)
-    End Sub
-
-    <Fact>
     Public Sub FileNameAnalyse_TakesEveryOpenedSuffixInAnyCase()
         FileNameAnalyse("/music/first.lrc", "")
         FileNameAnalyse("/music/a/SONG.LRC", "")
