@@ -259,7 +259,7 @@ Partial Public Class frmMain
         Dim StrStyleIndices As ListBox.SelectedIndexCollection
         StrStyleIndices = lstRome2.SelectedIndices
         Dim stri As Integer
-        For Each stri In StrStyleIndices
+        For Each stri In StrStyleIndices.Cast(Of Integer).ToArray() ' a copy: Mono refuses to go on over a changed collection
             lstRome2.Items.RemoveAt(stri)
         Next stri
     End Sub
@@ -383,7 +383,7 @@ Partial Public Class frmMain
         Dim strStyleIndices As ListBox.SelectedIndexCollection
         strStyleIndices = lstAllFile.SelectedIndices
         Dim stri As Integer
-        For Each stri In strStyleIndices
+        For Each stri In strStyleIndices.Cast(Of Integer).ToArray() ' a copy: Mono refuses to go on over a changed collection
             lstAllFile.Items.RemoveAt(stri)
         Next stri
     End Sub

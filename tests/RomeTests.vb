@@ -9,6 +9,26 @@ Public Class RomeTests
     End Function
 
     <Fact>
+    Public Sub OpenConvertDeleteSave_WritesPhoneticNameBesideTheSource()
+        Main.txtRomePath.Text = WriteFile("rome.txt", "君の事だけ" & vbLf & "作詞")
+        FileRomeOpen(Main.txtRomePath.Text, Main)
+        Main.cbxRome1.Checked = True
+        Click(Main.btnRomeChange)
+        Main.lstRome2.SelectedIndex = 1
+        Click(Main.btnRomeDel)
+        Click(Main.btnRomeSave)
+        Dim saved As String = Path.Combine(Dir, "(音)rome.txt")
+        Assert.Equal({"(ku n) no (ji) da ke"}, File.ReadAllLines(saved))
+        Assert.Equal("文件保存在" & saved, Messages.Single)
+    End Sub
+
+    <Fact>
+    Public Sub HelpExamples_AnnotationsAndHaWa()
+        Assert.Equal({"no da ke", "(ki mi) no (ko to) da ke", "(ko n do) ko so {wa} i ji wo ha ra na i"},
+                     ToRome("君の事だけ", "君(きみ)の事(こと)だけ", "今度(こんど) こそは いじを はらない"))
+    End Sub
+
+    <Fact>
     Public Sub NoUTa_ReadsUInBothScripts()
         Assert.Equal({"bo ku no u ta", "bo ku no u ta"}, ToRome("ぼくのうた", "ボクノウタ"))
     End Sub
