@@ -25,6 +25,28 @@ Public Class TextTabTests
     End Sub
 
     <Fact>
+    Public Sub HandOn_ConvertedLinesGoToTheKanaPhoneticAndAnnotationTabs()
+        Main.cbxTextToKana.Checked = True
+        Main.cbxTextToRome.Checked = True
+        Convert("[00:01.00]ぼくのうた")
+        Dim src As String = Main.txtTextPath.Text
+        Assert.Equal({"[00:01.00]ぼくのうた"}, Items(Main.lstKana1))
+        Assert.Equal({"[00:01.00]ぼくのうた"}, Items(Main.lstRome1))
+        Assert.Equal({src, src}, {Main.txtKanaPath.Text, Main.txtRomePath.Text})
+        Main.cbxKanaToRome.Checked = True
+        Main.rbKana2.Checked = True
+        Click(Main.btnKanaChange)
+        Assert.Equal({"[00:01.00]ボクノウタ"}, Items(Main.lstRome1))
+        Main.cbxTextToKana.Checked = False
+        Main.cbxTextToRome.Checked = False
+        Main.cbxTextToHZZY.Checked = True
+        Click(Main.btnTextChange)
+        Assert.Equal({"[00:01.00]ぼくのうた"}, Items(Main.lstZY1))
+        Assert.Equal({"[00:01.00]ぼくのうた"}, Items(Main.lstZY2))
+        Assert.Equal(src, Main.txtZYpath.Text)
+    End Sub
+
+    <Fact>
     Public Sub TimeTags_AllLeadingTagsGoAndAnUnclosedOneStays()
         Main.cbxTextTime.Checked = True
         Main.cbxTextText.Checked = False
