@@ -153,8 +153,8 @@ Partial Public Class frmMain
     End Sub
 
 
-    ' Mono's RichTextBox raises no SelectionChanged for a selection made with the mouse or the
-    ' keyboard, so MouseUp and KeyUp run this too.
+    ' Mono's RichTextBox does not raise SelectionChanged for every selection made with the mouse
+    ' or the keyboard (a double-click raises none), so MouseUp and KeyUp run this too.
     Private Sub rtxtZYtext_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rtxtZYtext.SelectionChanged, rtxtZYtext.MouseUp, rtxtZYtext.KeyUp
         AutoZYFlag = False
         zyStrX = rtxtZYtext.SelectionStart
