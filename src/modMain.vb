@@ -935,7 +935,7 @@ Module modMain
     ''' leaves the fields unchanged.
     ''' </summary>
     Public Sub FileNameAnalyse(ByVal path As String, ByVal ComPath As String)
-        If LCase(Strings.Right(path, 4)) = ".lrc" Or LCase(Strings.Right(path, 4)) = ".txt" Or LCase(Strings.Right(path, 4)) = ".rtf" Then
+        If {".lrc", ".txt", ".rtf"}.Contains(LCase(Strings.Right(path, 4))) Then
             Dim i As Integer = path.Length
             For x = i To 1 Step -1
                 If (Mid(path, x, 1) = "\" Or Mid(path, x, 1) = IO.Path.DirectorySeparatorChar) Then
