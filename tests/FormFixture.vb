@@ -43,6 +43,13 @@ Public MustInherit Class FormFixture
         Return p
     End Function
 
+    ''' <summary>Checks that the file name in Dir holds lines and that the one message names it.</summary>
+    Protected Sub AssertSaved(ByVal name As String, ByVal lines As String())
+        Dim saved As String = Path.Combine(Dir, name)
+        Assert.Equal(lines, File.ReadAllLines(saved))
+        Assert.Equal("文件保存在" & saved, Messages.Single)
+    End Sub
+
     ''' <summary>Runs act and returns what it made in the program's folder, which is removed after the test.</summary>
     Protected Function MadeInProgramFolder(ByVal act As Action) As String()
         Dim before = Directory.GetFileSystemEntries(Application.StartupPath)

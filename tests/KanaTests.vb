@@ -19,9 +19,7 @@ Public Class KanaTests
         Click(Main.btnKanaChange)
         Main.rbKanaLRC.Checked = True
         Click(Main.btnKanaSave)
-        Dim saved As String = Path.Combine(Dir, "◎kana.lrc")
-        Assert.Equal({"[00:01.00]ボクノウタ", "ABC 123"}, File.ReadAllLines(saved))
-        Assert.Equal("文件保存在" & saved, Messages.Single)
+        AssertSaved("◎kana.lrc", {"[00:01.00]ボクノウタ", "ABC 123"})
     End Sub
 
     <Fact>

@@ -17,9 +17,7 @@ Public Class RomeTests
         Main.lstRome2.SelectedIndex = 1
         Click(Main.btnRomeDel)
         Click(Main.btnRomeSave)
-        Dim saved As String = Path.Combine(Dir, "(音)rome.txt")
-        Assert.Equal({"(ku n) no (ji) da ke"}, File.ReadAllLines(saved))
-        Assert.Equal("文件保存在" & saved, Messages.Single)
+        AssertSaved("(音)rome.txt", {"(ku n) no (ji) da ke"})
     End Sub
 
     <Fact>

@@ -19,9 +19,7 @@ Public Class TextTabTests
         Main.txtTextFind2.Text = "歌"
         Assert.Equal({"愛してる", "君の歌"}, Convert("[00:01.00]爱してる", "[00:02.50]  君の声  "))
         Click(Main.btnTextSave)
-        Dim saved As String = Path.Combine(Dir, "★text.txt")
-        Assert.Equal({"愛してる", "君の歌"}, File.ReadAllLines(saved))
-        Assert.Equal("文件保存在" & saved, Messages.Single)
+        AssertSaved("★text.txt", {"愛してる", "君の歌"})
     End Sub
 
     <Fact>

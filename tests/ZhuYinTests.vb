@@ -66,9 +66,7 @@ Public Class ZhuYinTests
         Click(Main.btnZYEnter)
         Main.rbZYLRC.Checked = True
         Click(Main.btnZYsave)
-        Dim saved As String = Path.Combine(Dir, "☆zy.lrc")
-        Assert.Equal({"[00:01.00]愛(あい)しい人よ"}, File.ReadAllLines(saved))
-        Assert.Equal("文件保存在" & saved, Messages.Single)
+        AssertSaved("☆zy.lrc", {"[00:01.00]愛(あい)しい人よ"})
     End Sub
 
     <Fact>
