@@ -300,11 +300,11 @@ Module modMain
 
                 If rb2.Checked = True And cbx7.Checked = False Then
                     '取消掉一对[] 标记
-                    Do Until InStr(lstStr, Two) = 0
-                        ' Removes each span from flag2 to Two, including both markers, e.g.
-                        ' "ab(cd)ef" with "()" becomes "abef". The search always restarts at the
-                        ' first occurrence.
-                        lstStr = Left(lstStr, InStr(lstStr, flag2) - 1) + Mid(lstStr, InStr(lstStr, Two) + Two.Length)
+                    Do Until InStr(lstStr, flag2) = 0 OrElse InStr(InStr(lstStr, flag2), lstStr, Two) = 0
+                        ' Removes each span from flag2 to the first Two after it, including both
+                        ' markers, e.g. "ab(cd)ef" with "()" becomes "abef". The search always
+                        ' restarts at the first occurrence, and a Two with no flag2 before it stays.
+                        lstStr = Left(lstStr, InStr(lstStr, flag2) - 1) + Mid(lstStr, InStr(InStr(lstStr, flag2), lstStr, Two) + Two.Length)
                         Application.DoEvents()
                     Loop
                     Dim intLeft As Integer
@@ -321,11 +321,14 @@ Module modMain
                     ' formed by a replacement is matched again. Example: search "ab" with
                     ' replacement "b" turns "aab" into "ab" and then "b".
                     Do Until InStr(lstStr, txt1.Text) = 0
+                        ' A replacement that holds the search text, or equals it, would be found
+                        ' again without end, so it is made once throughout instead.
+                        If InStr(txt2.Text, txt1.Text) <> 0 Then
+                            lstStr = Replace(lstStr, txt1.Text, txt2.Text)
+                            Exit Do
+                        End If
                         lstStr = Left(lstStr, InStr(lstStr, txt1.Text) - 1) + txt2.Text + Mid(lstStr, InStr(lstStr, txt1.Text) + txt1.Text.Length)
                         Application.DoEvents()
-                        ' Ends the loop when search and replacement are equal, since the same text
-                        ' would be found every time.
-                        If txt1.Text = txt2.Text Then Exit Do
                     Loop
                 End If
                 If cbx6.Checked = True Then
@@ -391,9 +394,14 @@ Module modMain
                 Next
                 If cbx1.Checked = True And txt1.Text <> "" = True Then '如果选中替换且有文字
                     Do Until InStr(strKana, txt1.Text) = 0 '直到搜索不到你要替换的字符串时停止
+                        ' A replacement that holds the search text, or equals it, would be found
+                        ' again without end, so it is made once throughout instead.
+                        If InStr(txt2.Text, txt1.Text) <> 0 Then
+                            strKana = Replace(strKana, txt1.Text, txt2.Text)
+                            Exit Do
+                        End If
                         strKana = Left(strKana, InStr(strKana, txt1.Text) - 1) + txt2.Text + Mid(strKana, InStr(strKana, txt1.Text) + txt1.Text.Length)
                         Application.DoEvents()
-                        If txt1.Text = txt2.Text Then Exit Do
                     Loop
                 End If
                 lst2.Items.Add(strKana)
@@ -525,9 +533,14 @@ Module modMain
                 Loop
                 If cbx1.Checked = True And txt1.Text <> "" = True Then '如果选中替换且有文字
                     Do Until InStr(strKana, txt1.Text) = 0 '直到搜索不到你要替换的字符串时停止
+                        ' A replacement that holds the search text, or equals it, would be found
+                        ' again without end, so it is made once throughout instead.
+                        If InStr(txt2.Text, txt1.Text) <> 0 Then
+                            strKana = Replace(strKana, txt1.Text, txt2.Text)
+                            Exit Do
+                        End If
                         strKana = Left(strKana, InStr(strKana, txt1.Text) - 1) + txt2.Text + Mid(strKana, InStr(strKana, txt1.Text) + txt1.Text.Length)
                         Application.DoEvents()
-                        If txt1.Text = txt2.Text Then Exit Do
                     Loop
                 End If
                 ' The result is trimmed, so a space added before the first kana does not reach the
@@ -636,12 +649,18 @@ Module modMain
                 If cbx1.Checked = True And txt1.Text <> "" = True Then
 
                     Do Until InStr(lstStr, txt1.Text) = 0
+                        ' A replacement that holds the search text, or equals it, would be found
+                        ' again without end, so it is made once throughout instead.
+                        If InStr(txt2.Text, txt1.Text) <> 0 Then
+                            lstStr = Replace(lstStr, txt1.Text, txt2.Text)
+                            strTemp = strfile
+                            Exit Do
+                        End If
                         lstStr = Left(lstStr, InStr(lstStr, txt1.Text) - 1) + txt2.Text + Mid(lstStr, InStr(lstStr, txt1.Text) + txt1.Text.Length)
                         Application.DoEvents()
                         ' strTemp becomes non-empty only when this line had a replacement. blFlag
                         ' then allows a single note per call.
                         strTemp = strfile
-                        If txt1.Text = txt2.Text Then Exit Do
                     Loop
                 End If
                 If strTemp <> "" And blFlag = True Then
@@ -920,9 +939,14 @@ Module modMain
         ' beginning after each replacement.
         If blflag = True And input <> "" = True Then
             Do Until InStr(strTemp, txt1.Text) = 0
+                ' A replacement that holds the search text, or equals it, would be found
+                ' again without end, so it is made once throughout instead.
+                If InStr(txt2.Text, txt1.Text) <> 0 Then
+                    strTemp = Replace(strTemp, txt1.Text, txt2.Text)
+                    Exit Do
+                End If
                 strTemp = Left(strTemp, InStr(strTemp, txt1.Text) - 1) + txt2.Text + Mid(strTemp, InStr(strTemp, txt1.Text) + txt1.Text.Length)
                 Application.DoEvents()
-                If txt1.Text = txt2.Text Then Exit Do
             Loop
         End If
         Return strTemp

@@ -27,10 +27,10 @@ Public Class BatchTests
         Main.lstAllFile.Items.AddRange({WriteFile("a.lrc", "君の声"), WriteFile("b.lrc", "夢")})
         Main.cbxAllFind.Checked = True
         Main.txtAllFind1.Text = "声"
-        Main.txtAllFind2.Text = "歌"
+        Main.txtAllFind2.Text = "歌声"
         Dim made = MadeInProgramFolder(Sub() Click(Main.btnAllChange))
         Dim outDir As String = made.Single(Function(p) Directory.Exists(p))
-        Assert.Equal({"君の歌"}, File.ReadAllLines(Path.Combine(outDir, "a.txt")))
+        Assert.Equal({"君の歌声"}, File.ReadAllLines(Path.Combine(outDir, "a.txt")))
         Assert.Equal({"夢"}, File.ReadAllLines(Path.Combine(outDir, "b.txt")))
         Assert.Equal({"文件『a』发现匹配项,已替换!"}, File.ReadAllLines(outDir & ".txt"))
     End Sub
@@ -50,6 +50,8 @@ Public Class BatchTests
         Assert.Equal(renamed, Items(Main.lstAllFile))
         Assert.All(renamed, Sub(p) Assert.True(File.Exists(p)))
         Assert.Equal("重命名完毕!", Messages.Single)
+        Main.txtAllFind2.Text = "-old-new"
+        Assert.Equal("a-old-new", Mod_FileName_Replace("a-old", Main.txtAllFind1, Main.txtAllFind2))
         Main.lstAllFile.Items.Clear()
         Main.lstAllFile.Items.Add(WriteFile("x.lrc", "abc"))
         Main.MD5ToolStripMenuItem.PerformClick()

@@ -16,10 +16,13 @@ Public Class KanaTests
         FileKanaOpen(Main.txtKanaPath.Text, Main)
         Main.rbKana2.Checked = True
         Main.rbHorn2.Checked = True
+        Main.cbxTextFind.Checked = True ' the text tab's find/replace applies here too
+        Main.txtTextFind1.Text = "ウタ"
+        Main.txtTextFind2.Text = "ウタウタ"
         Click(Main.btnKanaChange)
         Main.rbKanaLRC.Checked = True
         Click(Main.btnKanaSave)
-        AssertSaved("◎kana.lrc", {"[00:01.00]ボクノウタ", "ABC 123"})
+        AssertSaved("◎kana.lrc", {"[00:01.00]ボクノウタウタ", "ABC 123"})
     End Sub
 
     <Fact>

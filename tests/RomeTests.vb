@@ -13,11 +13,14 @@ Public Class RomeTests
         Main.txtRomePath.Text = WriteFile("rome.txt", "君の事だけ" & vbLf & "作詞")
         FileRomeOpen(Main.txtRomePath.Text, Main)
         Main.cbxRome1.Checked = True
+        Main.cbxTextFind.Checked = True ' the text tab's find/replace applies here too
+        Main.TxtTextFind1.Text = "ke"
+        Main.TxtTextFind2.Text = "ke ke"
         Click(Main.btnRomeChange)
         Main.lstRome2.SelectedIndex = 1
         Click(Main.btnRomeDel)
         Click(Main.btnRomeSave)
-        AssertSaved("(音)rome.txt", {"(ku n) no (ji) da ke"})
+        AssertSaved("(音)rome.txt", {"(ku n) no (ji) da ke ke"})
     End Sub
 
     <Fact>

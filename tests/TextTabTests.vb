@@ -60,7 +60,7 @@ Public Class TextTabTests
     <Fact>
     Public Sub PairRemoval_DropsEachPairThenAnOpenerCutsTheRest()
         Main.rbTextDel2.Checked = True
-        Assert.Equal({"君の歌", "夢"}, Convert("君〖きみ〗の歌〖うた〗", "夢〖ゆめ"))
+        Assert.Equal({"君の歌", "夢", "夢〗", "歌〗君"}, Convert("君〖きみ〗の歌〖うた〗", "夢〖ゆめ", "夢〗", "歌〗君〖きみ"))
     End Sub
 
     <Fact>
@@ -78,6 +78,9 @@ Public Class TextTabTests
         Main.txtTextFind1.Text = "ab"
         Main.txtTextFind2.Text = "b"
         Assert.Equal({"b"}, Convert("aab"))
+        Main.txtTextFind1.Text = "声"
+        Main.txtTextFind2.Text = "歌声"
+        Assert.Equal({"歌声と歌声"}, Convert("声と声"))
     End Sub
 
     <Fact>
