@@ -203,9 +203,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub lstZY2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lstZY2.KeyUp
-        If lstZY1.Items.Count <> 0 Or lstZY2.Items.Count <> 0 Then
+        If (lstZY1.Items.Count <> 0 Or lstZY2.Items.Count <> 0) And lstZY2.SelectedIndex <> -1 Then
             ' Switching lines loads the working line into the editor, clears the selection state
-            ' and writes the whole list to LastTemp.txt.
+            ' and writes the whole list to LastTemp.txt. With no line selected nothing changes.
             ZhuYiIndex = lstZY2.SelectedIndex
             rtxtZYtext.Text = lstZY2.Items(ZhuYiIndex).ToString
             HandPhAl = ""
@@ -222,7 +222,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub lstZY2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstZY2.MouseClick
-        If lstZY1.Items.Count <> 0 Or lstZY2.Items.Count <> 0 Then
+        If (lstZY1.Items.Count <> 0 Or lstZY2.Items.Count <> 0) And lstZY2.SelectedIndex <> -1 Then
             ZhuYiIndex = lstZY2.SelectedIndex
             rtxtZYtext.Text = lstZY2.Items(ZhuYiIndex).ToString
             HandPhAl = ""

@@ -25,9 +25,10 @@ Module modDataFixed
         ' is looked up.
         If InStr(tmp, "(") < InStr(tmp, ")") Then
             ' Drops every "(...)" group so that only the base text is left. For example, "愛(あい)"
-            ' becomes "愛". The result must be exactly one table key, or the lookup finds nothing.
-            Do While InStr(tmp, ")") <> 0
-                tmp = Left(tmp, InStr(tmp, "(") - 1) & Mid(tmp, InStr(tmp, ")") + ")".Length)
+            ' becomes "愛". A ")" with no "(" before it stays. The result must be exactly one table
+            ' key, or the lookup finds nothing.
+            Do While InStr(tmp, "(") <> 0 AndAlso InStr(InStr(tmp, "("), tmp, ")") <> 0
+                tmp = Left(tmp, InStr(tmp, "(") - 1) & Mid(tmp, InStr(InStr(tmp, "("), tmp, ")") + ")".Length)
                 ' Pumps the Windows Forms message queue on each pass through the loop.
                 System.Windows.Forms.Application.DoEvents()
             Loop

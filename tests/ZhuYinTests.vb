@@ -49,6 +49,10 @@ Public Class ZhuYinTests
         OpenAndPickLine("[00:01.00]爱しい人よ" & vbLf & "[00:02.00]君の声", 1)
         Assert.Equal("[00:02.00]君の声", Main.rtxtZYtext.Text)
         Assert.Equal({"[00:01.00]爱しい人よ", "[00:02.00]君の声"}, File.ReadAllLines(lastTemp))
+        Main.lstZY2.SelectedIndex = -1 ' as after tabbing into the list or clicking below its rows
+        Raise(Main.lstZY2, "OnKeyUp", New KeyEventArgs(Keys.Down))
+        Raise(Main.lstZY2, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.Equal("[00:02.00]君の声", Main.rtxtZYtext.Text)
         DragOver(11, 12)
         Assert.Equal("の", Main.txtZY1.Text)
         Assert.Equal("清除", Main.btnZYReset.Text)
@@ -98,5 +102,6 @@ Public Class ZhuYinTests
         Assert.Equal("頃(ごろ)", AutoPhAlValue("頃(ころ)", "", "あの"))
         Assert.Equal("", AutoPhAlValue("愛", "しい", ""))
         Assert.Equal("", AutoPhAlValue("愛(あい)", "する", ""))
+        Assert.Equal("", AutoPhAlValue("愛(あい))", "しいね", ""))
     End Sub
 End Class
