@@ -259,7 +259,7 @@ Partial Public Class frmMain
         Dim StrStyleIndices As ListBox.SelectedIndexCollection
         StrStyleIndices = lstRome2.SelectedIndices
         Dim stri As Integer
-        For Each stri In StrStyleIndices.Cast(Of Integer).ToArray() ' a copy: Mono refuses to go on over a changed collection
+        For Each stri In StrStyleIndices.Cast(Of Integer).Reverse().ToArray() ' a copy, last first, so no removal shifts the rest
             lstRome2.Items.RemoveAt(stri)
         Next stri
     End Sub
@@ -383,7 +383,7 @@ Partial Public Class frmMain
         Dim strStyleIndices As ListBox.SelectedIndexCollection
         strStyleIndices = lstAllFile.SelectedIndices
         Dim stri As Integer
-        For Each stri In strStyleIndices.Cast(Of Integer).ToArray() ' a copy: Mono refuses to go on over a changed collection
+        For Each stri In strStyleIndices.Cast(Of Integer).Reverse().ToArray() ' a copy, last first, so no removal shifts the rest
             lstAllFile.Items.RemoveAt(stri)
         Next stri
     End Sub
@@ -459,9 +459,16 @@ Partial Public Class frmMain
                 ' the count. A root with A and B, where A holds C, ends as [root, A, B, C]. A root
                 ' with no subfolders leaves count 1, so the loop never runs.
                 While iSubFolder <> lstDirz.Items.Count '多级子目录搜索
-                    For Each sSubFolder In My.Computer.FileSystem.GetDirectories(lstDirz.Items(iSubFolder).ToString)
-                        lstDirz.Items.Add(sSubFolder)
-                    Next
+                    Try
+                        For Each sSubFolder In My.Computer.FileSystem.GetDirectories(lstDirz.Items(iSubFolder).ToString)
+                            lstDirz.Items.Add(sSubFolder)
+                        Next
+                    Catch ex As UnauthorizedAccessException
+                        ' A folder the user may not read leaves the queue, so its files are not
+                        ' listed either.
+                        lstDirz.Items.RemoveAt(iSubFolder)
+                        Continue While
+                    End Try
                     iSubFolder = iSubFolder + 1
                     Application.DoEvents()
                 End While
