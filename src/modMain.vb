@@ -202,6 +202,7 @@ Module modMain
                                                     If forceFlag = True Then
                                                         MessageBox.Show("用户中止！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                                         forceFlag = False
+                                                        frmMain.pbr.Value = 0
                                                         Exit Sub                                                '弹出窗体体中止则结束查询
                                                     End If
                                                     strWord = Mid(strWord, intC + 1)                            '该字之后的赋值到繁体检测
@@ -237,7 +238,7 @@ Module modMain
                                 If uFTflag = False Then                                 '如果非半角符号才会弹窗
                                     If cbx4.Checked = False And strTG.Length <> 1 Then  '如果有重复项出现弹窗处理
                                         '----------------------------------------------------------------------------------------
-                                        frmDialog.txt1.Text = lst1.Items(intA).ToString                                     '显示原文
+                                        frmDialog.txt1.Text = strJapen                                                      '显示原文
                                         frmDialog.txt2.Text = Mid(strJapen, intB, 1)
                                         frmDialog.txt3.Text = strTG.GetValue(0).ToString
                                         frmDialog.lstText.Items.Clear()
@@ -1285,9 +1286,9 @@ Module modMain
                         frmDialog.txt2.Text = Left(strTemp2, intA)       '显示简体
                         frmDialog.txt3.Text = strTG.GetValue(0).ToString        '第一个候选简体
                         frmDialog.lstText.Items.Clear()
-                        ' txt1's length minus what is left gives the 0-based start. 々 expansion
-                        ' keeps the lengths equal.
-                        frmDialog.SelectTextX = txt1.Text.Length - strTemp2.Length  '定义需要选择的起点
+                        ' txt1's length without its leading spaces, as the dialog shows it, minus
+                        ' what is left gives the 0-based start. 々 expansion keeps the lengths equal.
+                        frmDialog.SelectTextX = txt1.Text.TrimStart.Length - strTemp2.Length  '定义需要选择的起点
                         frmDialog.SelectTextY = Left(strTemp2, intA).Length      '定义需要选择的长度
                         frmDialog.txt1.Select(frmDialog.SelectTextX, frmDialog.SelectTextY)
                         For intB = 0 To strTG.Length - 1
