@@ -31,7 +31,7 @@ Public Class frmDialog
         Me.Close()
     End Sub
 
-    Private Sub frmdlgText_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmDialog_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         If Me.Width <= 302 Then Me.Width = 302
         If Me.Height <= 240 Then Me.Height = 240
     End Sub

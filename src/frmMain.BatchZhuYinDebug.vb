@@ -442,7 +442,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub BtnDebugAnalysis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDebugAnalysis.Click
+    Private Sub btnDebugAnalysis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDebugAnalysis.Click
         If lstDebugFilelist.Items.Count <> 0 Then
             Panel6.Enabled = False
             If rbDebugAlphabet.Checked = True Then

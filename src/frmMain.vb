@@ -20,7 +20,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '窗体-------------------------------------
         '设置图标
         Me.Icon = My.Resources.LRC仮名ICON
@@ -151,9 +151,9 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Wired to CheckedChanged despite the name. TG and Word can only be set while Text is checked.
+    ''' TG and Word can only be set while Text is checked.
     ''' </summary>
-    Private Sub cbxTextText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxTextText.CheckedChanged
+    Private Sub cbxTextText_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxTextText.CheckedChanged
         cbxTextTG.Enabled = cbxTextText.Checked
         cbxTextWord.Enabled = cbxTextText.Checked
     End Sub
@@ -204,7 +204,7 @@ Partial Public Class frmMain
         rbTextDel2.Checked = True
     End Sub
 
-    Private Sub cbxTextFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxTextFind.CheckedChanged
+    Private Sub cbxTextFind_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxTextFind.CheckedChanged
         txtTextFind1.Enabled = cbxTextFind.Checked
         txtTextFind2.Enabled = cbxTextFind.Checked
     End Sub
@@ -238,7 +238,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnRomesave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRomeSave.Click
+    Private Sub btnRomeSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRomeSave.Click
         ' Same save rules as the text tab, with the (音) prefix.
         If lstRome2.Items.Count <> 0 And txtRomePath.Text <> "" Then  '保存文件
             Dim sRomeFlag As String
@@ -256,12 +256,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnRomeDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRomeDel.Click
-        Dim StrStyleIndices As ListBox.SelectedIndexCollection
-        StrStyleIndices = lstRome2.SelectedIndices
-        Dim stri As Integer
-        For Each stri In StrStyleIndices.Cast(Of Integer).Reverse().ToArray() ' a copy, last first, so no removal shifts the rest
-            lstRome2.Items.RemoveAt(stri)
-        Next stri
+        Dim index As Integer
+        For Each index In lstRome2.SelectedIndices.Cast(Of Integer).Reverse().ToArray() ' a copy, last first, so no removal shifts the rest
+            lstRome2.Items.RemoveAt(index)
+        Next index
     End Sub
 
     Private Sub btnRomeChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRomeChange.Click
@@ -272,7 +270,7 @@ Partial Public Class frmMain
         ' The find/replace inputs here come from the text tab, so that tab's settings apply to
         ' phonetic conversion too.
         Mod_Change_Rome(lstRome1, lstRome2, _
-        cbxTextFind, cbxRome1, cbxRome2, TxtTextFind1, TxtTextFind2)
+        cbxTextFind, cbxRome1, cbxRome2, txtTextFind1, txtTextFind2)
         tslInfo.Text = "就绪"
         Panel3.Enabled = True
     End Sub
@@ -361,7 +359,7 @@ Partial Public Class frmMain
         GroupBox7.Enabled = cbxAllmodRome.Checked
     End Sub
 
-    Private Sub cbxAllFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxAllFind.CheckedChanged
+    Private Sub cbxAllFind_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxAllFind.CheckedChanged
         txtAllFind1.Enabled = cbxAllFind.Checked
         txtAllFind2.Enabled = cbxAllFind.Checked
     End Sub
@@ -380,12 +378,10 @@ Partial Public Class frmMain
 
     Private Sub btnAllListOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAllListOut.Click
         '移除选定
-        Dim strStyleIndices As ListBox.SelectedIndexCollection
-        strStyleIndices = lstAllFile.SelectedIndices
-        Dim stri As Integer
-        For Each stri In strStyleIndices.Cast(Of Integer).Reverse().ToArray() ' a copy, last first, so no removal shifts the rest
-            lstAllFile.Items.RemoveAt(stri)
-        Next stri
+        Dim index As Integer
+        For Each index In lstAllFile.SelectedIndices.Cast(Of Integer).Reverse().ToArray() ' a copy, last first, so no removal shifts the rest
+            lstAllFile.Items.RemoveAt(index)
+        Next index
     End Sub
 
     Private Sub btnAllListClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAllListClear.Click
@@ -397,7 +393,7 @@ Partial Public Class frmMain
         Dim sCurrentFolder As String   '目录缓冲
         Dim sSubFolder As String           '子目录
         Dim iFile As Integer             '文件序号
-        Dim sFullNamez As String     '文件名缓冲
+        Dim sFullName As String     '文件名缓冲
 
         ' The button caption chooses the mode. It must match the menu item text copied in by
         ' tsmOpenAll_Click or tsmOpenClamp_Click, and a caption matching neither makes the click
@@ -443,52 +439,52 @@ Partial Public Class frmMain
                 Dim lsti As Integer              '目录序号
                 ' A hidden ListBox serves as a growing queue of folders and is disposed at the
                 ' end.
-                Dim lstDirz As New ListBox      '目录列表
+                Dim lstDirs As New ListBox      '目录列表
                 ComDir = fbdAll.SelectedPath
                 ' Folder mode replaces the list, while file mode appends to it.
                 lstAllFile.Items.Clear()
                 '列出所有文件夹-----------------------------------------------------------
-                lstDirz.Items.Add(ComDir)                                             '源目录加入目录列表
+                lstDirs.Items.Add(ComDir)                                             '源目录加入目录列表
                 ' The root sits at index 0 and its direct children follow. The loop below starts
                 ' at 1, so the root is not scanned twice.
                 For Each sCurrentFolder In My.Computer.FileSystem.GetDirectories(ComDir) '第一级子目录搜索
-                    lstDirz.Items.Add(sCurrentFolder)                                 '第一级子目录加入目录列表
+                    lstDirs.Items.Add(sCurrentFolder)                                 '第一级子目录加入目录列表
                     Application.DoEvents()
                 Next
                 ' Breadth-first: each queued folder appends its children until the index reaches
                 ' the count. A root with A and B, where A holds C, ends as [root, A, B, C]. A root
                 ' with no subfolders leaves count 1, so the loop never runs.
-                While iSubFolder <> lstDirz.Items.Count '多级子目录搜索
+                While iSubFolder <> lstDirs.Items.Count '多级子目录搜索
                     Try
-                        For Each sSubFolder In My.Computer.FileSystem.GetDirectories(lstDirz.Items(iSubFolder).ToString)
-                            lstDirz.Items.Add(sSubFolder)
+                        For Each sSubFolder In My.Computer.FileSystem.GetDirectories(lstDirs.Items(iSubFolder).ToString)
+                            lstDirs.Items.Add(sSubFolder)
                         Next
                     Catch ex As UnauthorizedAccessException
                         ' A folder the user may not read leaves the queue, so its files are not
                         ' listed either.
-                        lstDirz.Items.RemoveAt(iSubFolder)
+                        lstDirs.Items.RemoveAt(iSubFolder)
                         Continue While
                     End Try
                     iSubFolder = iSubFolder + 1
                     Application.DoEvents()
                 End While
                 '列出所有文件------------------------------------------------------------------
-                For lsti = 0 To lstDirz.Items.Count - 1                    '历遍子文件夹
-                    For Each sFullNamez In My.Computer.FileSystem.GetFiles(lstDirz.Items(lsti).ToString) '获取所有文件
+                For lsti = 0 To lstDirs.Items.Count - 1                    '历遍子文件夹
+                    For Each sFullName In My.Computer.FileSystem.GetFiles(lstDirs.Items(lsti).ToString) '获取所有文件
                         If tmsChangeFile.Checked = True Then
                             ' Only these exact spellings pass, so "song.Lrc" is skipped.
-                            Select Case Microsoft.VisualBasic.Right(sFullNamez, 4)
+                            Select Case Microsoft.VisualBasic.Right(sFullName, 4)
                                 Case ".rtf", ".RTF", ".txt", ".TXT", ".lrc", ".LRC"
-                                    If lstAllFile.FindStringExact(sFullNamez) = -1 Then '如果列表中没有该文件
-                                        lstAllFile.Items.Add(sFullNamez)                        '添加文件到转换目录
+                                    If lstAllFile.FindStringExact(sFullName) = -1 Then '如果列表中没有该文件
+                                        lstAllFile.Items.Add(sFullName)                        '添加文件到转换目录
                                     End If
                             End Select
                         End If
                         ' The two mode items are made exclusive by their click handlers. Rename
                         ' mode takes every file with no extension filter.
                         If tmsRenameFile.Checked = True Then
-                            If lstAllFile.FindStringExact(sFullNamez) = -1 Then '如果列表中没有该文件
-                                lstAllFile.Items.Add(sFullNamez)                        '添加文件到转换目录
+                            If lstAllFile.FindStringExact(sFullName) = -1 Then '如果列表中没有该文件
+                                lstAllFile.Items.Add(sFullName)                        '添加文件到转换目录
                             End If
                         End If
                         Application.DoEvents()
@@ -500,7 +496,7 @@ Partial Public Class frmMain
                 Me.btnAllFileOpen.Enabled = True
                 Me.btnAllListClear.Enabled = True
                 Me.btnAllListOut.Enabled = True
-                lstDirz.Dispose()
+                lstDirs.Dispose()
             End If
         End If
     End Sub
@@ -525,7 +521,7 @@ Partial Public Class frmMain
         lstAllFile.Items.Clear()
     End Sub
 
-    Private Sub btnAllChangenMod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAllChangeMod.Click
+    Private Sub btnAllChangeMod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAllChangeMod.Click
         cmsChange.Show(btnAllChangeMod, 2, 2)
     End Sub
 
@@ -566,7 +562,7 @@ Partial Public Class frmMain
         Me.MD5ToolStripMenuItem.Checked = Not (Me.MD5ToolStripMenuItem.Checked)
     End Sub
 
-    Private Sub cbxAllText_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxAllText.CheckedChanged
+    Private Sub cbxAllText_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxAllText.CheckedChanged
         cbxAllTG.Enabled = cbxAllText.Checked
         cbxAllWord.Enabled = cbxAllText.Checked
     End Sub

@@ -14,8 +14,8 @@ Public Class RomeTests
         FileRomeOpen(Main.txtRomePath.Text, Main)
         Main.cbxRome1.Checked = True
         Main.cbxTextFind.Checked = True ' the text tab's find/replace applies here too
-        Main.TxtTextFind1.Text = "ke"
-        Main.TxtTextFind2.Text = "ke ke"
+        Main.txtTextFind1.Text = "ke"
+        Main.txtTextFind2.Text = "ke ke"
         Click(Main.btnRomeChange)
         Main.lstRome2.SelectedIndex = 1
         Click(Main.btnRomeDel)

@@ -3,7 +3,7 @@ Public Class TextTabTests
 
     ''' <summary>Converts lines on the ＬＲＣ处理 tab as 转换 does and returns the converted lines.</summary>
     Private Function Convert(ParamArray lines As String()) As String()
-        Main.cmbTextDel1.Text = "/" ' the marks that Form1_Load sets
+        Main.cmbTextDel1.Text = "/" ' the marks that frmMain_Load sets
         Main.cmbTextDel2.Text = "〖〗"
         Main.txtTextPath.Text = WriteFile("text.lrc", String.Join(vbLf, lines))
         FileTextOpen(Main.txtTextPath.Text, Main)
