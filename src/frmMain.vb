@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Math
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
@@ -81,7 +80,7 @@ Partial Public Class frmMain
             ' Form.Opacity is clamped to 1, so one step of 1 takes it straight to full, and the
             ' progress bar reads Int(1 * 100) = 100.
             Opacity += 1
-            pbr.Value = Int(Opacity / 1 * 100)
+            pbr.Value = Int(Opacity * 100)
             tslInfo.Text = pbr.Value & "%"
         Else
             ' Once fully opaque the timer is stopped and disposed, so this branch runs at most

@@ -1,5 +1,3 @@
-Imports System
-Imports System.String
 ''' <summary>
 ''' Batch checks over the dictionary files listed in lstPath. Each routine loads files into
 ''' ListBoxes that are created here and never placed on a form. It reports progress on frm.pbr as a
@@ -344,13 +342,13 @@ Module modDebug
                             Dim strGWOuter As Array = modDataCommon.strGW
 
                             For intK = 0 To strGWOuter.Length - 1 Step 1
-                                If intFm + 1 = 1 Then
-                                    strTm = strGWOuter(intK) & Mid(strTk, intFm + 1 + 1)
+                                If intFm = 0 Then
+                                    strTm = strGWOuter(intK) & Mid(strTk, intFm + 2)
                                 Else
                                     ' strTm is the token with the character at position intFm + 1
                                     ' swapped for the variant; for "abc", position 2 and variant
                                     ' "x" give "axc".
-                                    strTm = Left(strTk, intFm + 1 - 1) & strGWOuter(intK) & Mid(strTk, intFm + 1 + 1)
+                                    strTm = Left(strTk, intFm) & strGWOuter(intK) & Mid(strTk, intFm + 2)
                                 End If
 
                                 ' Walks every position of strTm. At the replaced position, strTm

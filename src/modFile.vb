@@ -88,7 +88,7 @@ Module modFile
             Catch ex As Exception
                 FileClose(3)
 
-                MessageBox.Show("无法打开文件！" & ChrW(13) & ChrW(10) & ex.Message, "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("无法打开文件！" & vbCrLf & ex.Message, "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 .pbr.Value = 0
                 .lstText1.Items.Clear()
                 .lstText1.Refresh()
@@ -182,7 +182,7 @@ Module modFile
                 .tslInfo.Text = "就绪"
             Catch ex As Exception
                 FileClose(1)
-                MessageBox.Show("无法打开文件！" & ChrW(13) & ChrW(10) & ex.Message, "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("无法打开文件！" & vbCrLf & ex.Message, "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 .pbr.Value = 0
                 .lstRome1.Items.Clear()
                 .lstRome1.Refresh()
@@ -272,7 +272,7 @@ Module modFile
                 .tslInfo.Text = "就绪"
             Catch ex As Exception
                 FileClose(6)
-                MessageBox.Show("无法打开文件！" & ChrW(13) & ChrW(10) & ex.Message, "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("无法打开文件！" & vbCrLf & ex.Message, "错误", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 .pbr.Value = 0
                 .lstKana1.Items.Clear()
                 .lstKana1.Refresh()

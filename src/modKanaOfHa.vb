@@ -8,9 +8,6 @@ Module modKanaOfHa
     ''' </summary>
     Public Sub Base_Rome_KanaOfHa(ByVal Judge As String, ByVal JL3 As String, ByVal JL2 As String, ByVal JL1 As String, ByVal JN1 As String, ByVal JN2 As String, ByVal JN3 As String, ByVal Rev As String)
 
-        ' This is never changed, so the "= BracketsStatus" tests below amount to "is True".
-        Dim BracketsStatus As Boolean = True
-
         '検索開始
         Select Case Judge
 
@@ -88,15 +85,15 @@ Module modKanaOfHa
                             If BracketsB = False Then
                                 strJapen = "{wa}"
                                 strRev = "{a}"
-                            ElseIf BracketsB = BracketsStatus Then
+                            ElseIf BracketsB = True Then
                                 strJapen = "{wa}"
                                 strRev = "{a}"
                             End If
-                        ElseIf BracketsF = BracketsStatus Then
+                        ElseIf BracketsF = True Then
                             If BracketsB = False Then
                                 strJapen = "ha"
                                 strRev = "{a}"
-                            ElseIf BracketsB = BracketsStatus Then
+                            ElseIf BracketsB = True Then
                                 strJapen = "{wa}"
                                 strRev = "{a}"
                             End If

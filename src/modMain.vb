@@ -44,7 +44,7 @@ Module modMain
     Public HandPhAl As String                       '该变量存储读音
     Public HandFront As String                      '该变量存储注音前一个的值
     Public WordFlag As Boolean                      '该变量判断单词分离
-    Public PJPJ As String                           '该变量存储 半角 - 全角
+    Public PJPJ As String                           '该变量存储 平假 - 片假
     Public QJBJ As String                           '该变量存储 全角 - 半角
     Public Help_ZY_Flag As Boolean                  '该变量存储帮助文件是从弹出菜单还是菜单打开的
 
@@ -317,7 +317,7 @@ Module modMain
                     End If
                 End If
 
-                If cbx3.Checked = True And txt1.Text <> "" = True Then
+                If cbx3.Checked = True And txt1.Text <> "" Then
                     ' The search restarts from the beginning after every replacement, so text
                     ' formed by a replacement is matched again. Example: search "ab" with
                     ' replacement "b" turns "aab" into "ab" and then "b".
@@ -338,7 +338,7 @@ Module modMain
                     lst2.Items.Add(lstStr)          '加入处理后的值
                 End If
                 lstStr = "" '清空一个缓存
-                frmMain.pbr.Value = Int(CDbl(intA + 1) / CDbl(lst1.Items.Count) * 100)
+                frmMain.pbr.Value = Int((intA + 1) / lst1.Items.Count * 100)
             Next intA
         Catch ex As Exception
             ' The line number shown is 1-based. The failing line is not added to lst2, and later
@@ -393,7 +393,7 @@ Module modMain
                     End If
                     strKana += PJPJ '加入处理后的值
                 Next
-                If cbx1.Checked = True And txt1.Text <> "" = True Then '如果选中替换且有文字
+                If cbx1.Checked = True And txt1.Text <> "" Then '如果选中替换且有文字
                     Do Until InStr(strKana, txt1.Text) = 0 '直到搜索不到你要替换的字符串时停止
                         ' A replacement that holds the search text, or equals it, would be found
                         ' again without end, so it is made once throughout instead.
@@ -407,7 +407,7 @@ Module modMain
                 End If
                 lst2.Items.Add(strKana)
                 strKana = ""
-                frmMain.pbr.Value = Int(CDbl(intA + 1) / CDbl(lst1.Items.Count) * 100)
+                frmMain.pbr.Value = Int((intA + 1) / lst1.Items.Count * 100)
                 Application.DoEvents()
             Next intA
         Catch ex As Exception
@@ -532,7 +532,7 @@ Module modMain
                 Do Until InStr(strKana, ChrW(&HFF02) & " ") = 0
                     strKana = Left(strKana, InStr(strKana, ChrW(&HFF02) & " ") - 1) + ChrW(&HFF02) + Mid(strKana, InStr(strKana, ChrW(&HFF02) & " ") + 2)
                 Loop
-                If cbx1.Checked = True And txt1.Text <> "" = True Then '如果选中替换且有文字
+                If cbx1.Checked = True And txt1.Text <> "" Then '如果选中替换且有文字
                     Do Until InStr(strKana, txt1.Text) = 0 '直到搜索不到你要替换的字符串时停止
                         ' A replacement that holds the search text, or equals it, would be found
                         ' again without end, so it is made once throughout instead.
@@ -548,7 +548,7 @@ Module modMain
                 ' output.
                 lst2.Items.Add(strKana.Trim) '删除行前行后空格
                 strKana = ""
-                frmMain.pbr.Value = Int(CDbl(intA + 1) / CDbl(lst1.Items.Count) * 100)
+                frmMain.pbr.Value = Int((intA + 1) / lst1.Items.Count * 100)
                 Application.DoEvents()
             Next intA
         Catch ex As Exception
@@ -647,7 +647,7 @@ Module modMain
                 Else
                     lstStr = lst1.Items(intA).ToString
                 End If
-                If cbx1.Checked = True And txt1.Text <> "" = True Then
+                If cbx1.Checked = True And txt1.Text <> "" Then
 
                     Do Until InStr(lstStr, txt1.Text) = 0
                         ' A replacement that holds the search text, or equals it, would be found
@@ -676,7 +676,7 @@ Module modMain
                 End If
 
                 lstStr = "" '清空一个缓存
-                frmMain.pbr.Value = Int(CDbl(intA + 1) / CDbl(lst1.Items.Count) * 100)
+                frmMain.pbr.Value = Int((intA + 1) / lst1.Items.Count * 100)
             Next intA
         Catch ex As Exception
             MessageBox.Show("转换失败!处理第[" + (intA + 1).ToString + "]行时出错,请检查以下内容是否正确!" & vbLf & vbCr & lst1.Items(intA).ToString(), "抱歉!请手动修改原文件后重新转换", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -695,7 +695,7 @@ Module modMain
         Dim intA As Integer
         For intA = 0 To lst1.Items.Count - 1
             lst2.Items.Add(lst1.Items(intA).ToString)       '将已确定的选中的文件显示出来
-            frmMain.pbr.Value = Int(CDbl(intA + 1) / CDbl(lst1.Items.Count) * 100)
+            frmMain.pbr.Value = Int((intA + 1) / lst1.Items.Count * 100)
             Application.DoEvents()
         Next
         frmMain.tslInfo.Text = "就绪"
@@ -713,7 +713,7 @@ Module modMain
         Dim intA As Integer
         For intA = 0 To lst1.Items.Count - 1
             lst2.Items.Add(lst1.Items(intA).ToString)       '将已确定的选中的文件显示出来
-            frmMain.pbr.Value = Int(CDbl(intA + 1) / CDbl(lst1.Items.Count) * 100)
+            frmMain.pbr.Value = Int((intA + 1) / lst1.Items.Count * 100)
             Application.DoEvents()
         Next
         frmMain.tslInfo.Text = "就绪"
@@ -731,7 +731,7 @@ Module modMain
         For intA = 0 To lst1.Items.Count - 1
             lst2.Items.Add(lst1.Items(intA).ToString)       '将已确定的选中的文件显示出来
             lst3.Items.Add(lst1.Items(intA).ToString)       '将已确定的选中的文件显示出来
-            frmMain.pbr.Value = Int(CDbl(intA + 1) / CDbl(lst1.Items.Count) * 100)
+            frmMain.pbr.Value = Int((intA + 1) / lst1.Items.Count * 100)
             Application.DoEvents()
         Next
         frmMain.tslInfo.Text = "就绪"
@@ -748,7 +748,7 @@ Module modMain
         Dim intA As Integer
         For intA = 0 To lst2.Items.Count - 1
             lst1.Items.Add(lst2.Items(intA).ToString)       '将已确定的选中的文件显示出来
-            frm.pbr.Value = Int(CDbl(intA + 1) / CDbl(lst2.Items.Count) * 100)
+            frm.pbr.Value = Int((intA + 1) / lst2.Items.Count * 100)
             Application.DoEvents()
         Next
         frmMain.tslInfo.Text = "就绪"
@@ -871,7 +871,7 @@ Module modMain
             Next intA
             ' FileName is overwritten only by a non-empty result, so an empty title keeps the name
             ' set earlier.
-            If strJapen <> "" = True Then FileName = strJapen
+            If strJapen <> "" Then FileName = strJapen
         End If
     End Sub
 
@@ -912,7 +912,7 @@ Module modMain
             End If
             strOutput += PJPJ
         Next
-        If strOutput <> "" = True Then FileName = strOutput
+        If strOutput <> "" Then FileName = strOutput
     End Sub
 
     '重命名标题批量处理-文字替换
@@ -922,11 +922,11 @@ Module modMain
         ' Replacement runs only when the search text is set. With an empty replacement it runs
         ' only if input is not exactly the search text, so a whole title is never erased. Example:
         ' search "abc", replacement "": "abc" stays, "abcd" becomes "d".
-        If txt1.Text <> "" = True Then
-            If txt2.Text <> "" = True Then
+        If txt1.Text <> "" Then
+            If txt2.Text <> "" Then
                 blflag = True
             Else
-                If input <> txt1.Text = True Then
+                If input <> txt1.Text Then
                     blflag = True
                 Else
                     blflag = False
@@ -938,7 +938,7 @@ Module modMain
 
         ' An empty input is returned as it is. As in Mod_Change_Text, the loop restarts from the
         ' beginning after each replacement.
-        If blflag = True And input <> "" = True Then
+        If blflag = True And input <> "" Then
             Do Until InStr(strTemp, txt1.Text) = 0
                 ' A replacement that holds the search text, or equals it, would be found
                 ' again without end, so it is made once throughout instead.
@@ -1154,7 +1154,7 @@ Module modMain
                 End If
             Next
             ' An empty txt1 clears txt2 and leaves lst empty.
-            If strTemp <> "" = True Then
+            If strTemp <> "" Then
                 Base_HanZiZhuYin(strTemp) '把当前选中行的第一个汉字转行小时的所有汉字
                 If uHZflag = False Then
                     '自动注音候选提示
@@ -1239,15 +1239,10 @@ Module modMain
         ' Replaces Y characters starting at 0-based position X with strInput, matching
         ' TextBox.Select offsets. Example: "abcdef", X 2, Y 2, strInput "ZZ" gives "abZZef". The X
         ' = 0 branch gives the same result as the general one.
-        Dim strTemp As String = str
         If X = 0 Then
-            Dim strOutput As String
-            strOutput = strInput + Mid(strTemp, Y + 1)
-            lstZY.Items(idx) = strOutput
+            lstZY.Items(idx) = strInput + Mid(str, Y + 1)
         Else
-            Dim strOutput As String
-            strOutput = Left(strTemp, X) + strInput + Mid(strTemp, X + Y + 1)
-            lstZY.Items(idx) = strOutput
+            lstZY.Items(idx) = Left(str, X) + strInput + Mid(str, X + Y + 1)
         End If
 
     End Sub
@@ -1330,7 +1325,6 @@ Module modMain
         ' another program has open can still be hashed. On any error the message goes to the
         ' console and "" is returned.
         Dim strHashData As String = ""
-        Dim strBuilder As String = ""
         Dim FileStream As System.IO.FileStream = Nothing
         Dim arrbytHashValue() As Byte
         Dim md5Hasher As New System.Security.Cryptography.MD5CryptoServiceProvider()
@@ -1343,12 +1337,11 @@ Module modMain
             FileStream.Close()
             strHashData = System.BitConverter.ToString(arrbytHashValue)
             strHashData = strHashData.Replace("-", "")
-            strBuilder = strHashData
             '反馈输入流的哈希值
         Catch ex As System.Exception
             Console.WriteLine(ex.Message)
         End Try
-        Return strBuilder
+        Return strHashData
     End Function
 
 
