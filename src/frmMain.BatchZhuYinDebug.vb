@@ -206,8 +206,8 @@ Partial Public Class frmMain
         If (lstZY1.Items.Count <> 0 Or lstZY2.Items.Count <> 0) And lstZY2.SelectedIndex <> -1 Then
             ' Switching lines loads the working line into the editor, clears the selection state
             ' and writes the whole list to LastTemp.txt. With no line selected nothing changes.
-            ZhuYiIndex = lstZY2.SelectedIndex
-            rtxtZYtext.Text = lstZY2.Items(ZhuYiIndex).ToString
+            ZhuYinIndex = lstZY2.SelectedIndex
+            rtxtZYtext.Text = lstZY2.Items(ZhuYinIndex).ToString
             HandPhAl = ""
             HandFront = ""
             txtZY1.Text = ""
@@ -223,8 +223,8 @@ Partial Public Class frmMain
 
     Private Sub lstZY2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstZY2.MouseClick
         If (lstZY1.Items.Count <> 0 Or lstZY2.Items.Count <> 0) And lstZY2.SelectedIndex <> -1 Then
-            ZhuYiIndex = lstZY2.SelectedIndex
-            rtxtZYtext.Text = lstZY2.Items(ZhuYiIndex).ToString
+            ZhuYinIndex = lstZY2.SelectedIndex
+            rtxtZYtext.Text = lstZY2.Items(ZhuYinIndex).ToString
             HandPhAl = ""
             HandFront = ""
             txtZY1.Text = ""
@@ -258,8 +258,8 @@ Partial Public Class frmMain
         If rtxtZYtext.Text <> "" Then
             ' lstZY1 holds the original line and lstZY2 the edited one at the same index; the
             ' editor is then refreshed from lstZY2.
-            Call Mod_Change_HZZY_Auto(lstZY1.Items(ZhuYiIndex).ToString, lstZY2.Items(ZhuYiIndex).ToString, lstZY2, ZhuYiIndex, cbxZYAuto, cbxZYAutoAdd, cbxZYflag, rbZYflag1, rbZYflag2, cmbZYflag1.Text, cmbZYflag2.Text)
-            rtxtZYtext.Text = lstZY2.Items(ZhuYiIndex).ToString
+            Call Mod_Change_HZZY_Auto(lstZY1.Items(ZhuYinIndex).ToString, lstZY2.Items(ZhuYinIndex).ToString, lstZY2, ZhuYinIndex, cbxZYAuto, cbxZYAutoAdd, cbxZYflag, rbZYflag1, rbZYflag2, cmbZYflag1.Text, cmbZYflag2.Text)
+            rtxtZYtext.Text = lstZY2.Items(ZhuYinIndex).ToString
             Call TempHZZYSave(Application.StartupPath & "\LastTemp.txt", lstZY2, Me)
         End If
     End Sub
@@ -319,8 +319,8 @@ Partial Public Class frmMain
         If lstZY1.Items.Count <> 0 Or lstZY2.Items.Count <> 0 Then
             ' The reading replaces the range zyStrX and zyStrY in the current line; all selection
             ' state is then cleared so a stale range is not reused.
-            Call Mod_Change_HZZY(rtxtZYtext.Text, lstZY2, ZhuYiIndex, zyStrX, zyStrY, txtZY2.Text)
-            rtxtZYtext.Text = lstZY2.Items(ZhuYiIndex).ToString
+            Call Mod_Change_HZZY(rtxtZYtext.Text, lstZY2, ZhuYinIndex, zyStrX, zyStrY, txtZY2.Text)
+            rtxtZYtext.Text = lstZY2.Items(ZhuYinIndex).ToString
             HandPhAl = ""
             HandFront = ""
             txtZY1.Text = ""
@@ -339,11 +339,11 @@ Partial Public Class frmMain
             ' and "清除" writes an empty reading over the selection. The other handlers set these
             ' exact strings, so they must stay in step.
             If btnZYReset.Text = "重置" Then
-                lstZY2.Items(ZhuYiIndex) = lstZY1.Items(ZhuYiIndex)
+                lstZY2.Items(ZhuYinIndex) = lstZY1.Items(ZhuYinIndex)
             ElseIf btnZYReset.Text = "清除" Then
-                Call Mod_Change_HZZY(rtxtZYtext.Text, lstZY2, ZhuYiIndex, zyStrX, zyStrY, "")
+                Call Mod_Change_HZZY(rtxtZYtext.Text, lstZY2, ZhuYinIndex, zyStrX, zyStrY, "")
             End If
-            rtxtZYtext.Text = lstZY2.Items(ZhuYiIndex).ToString
+            rtxtZYtext.Text = lstZY2.Items(ZhuYinIndex).ToString
             HandPhAl = ""
             HandFront = ""
             txtZY1.Text = ""

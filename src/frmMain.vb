@@ -56,7 +56,7 @@ Partial Public Class frmMain
         If My.Application.CommandLineArgs.Contains("/debug") Then Debug_Load(Me)
         ' Outside debug mode the history tab lists Readme.txt one line per item. The file is
         ' decoded as GB2312, so a readme saved in another encoding shows garbled.
-        If DebugModel = False Then       '调试模式-----------------------------
+        If DebugMode = False Then       '调试模式-----------------------------
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\Readme.txt") = True Then
                 Dim s As New StreamReader(Application.StartupPath & "\Readme.txt", System.Text.Encoding.GetEncoding("GB2312"))
                 While s.EndOfStream = False

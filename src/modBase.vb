@@ -10,7 +10,7 @@ Partial Module modBase
     ''' </summary>
     Public FileReadLong As Integer = 100
     Public FileReadflag As Boolean = True
-    Public DebugModel As Boolean = False
+    Public DebugMode As Boolean = False
 #End Region
 
 #Region "软件调试模式"
@@ -33,10 +33,10 @@ Partial Module modBase
             .cmbAllDel1.DropDownStyle = ComboBoxStyle.DropDown
             .cmbAllDel2.DropDownStyle = ComboBoxStyle.DropDown
             ' The new read limit takes effect only for reads that start after this point. The flag
-            ' and DebugModel change together, so code testing either one sees the same mode.
+            ' and DebugMode change together, so code testing either one sees the same mode.
             FileReadLong = 1000
             FileReadflag = False
-            DebugModel = True
+            DebugMode = True
         End With
     End Sub
 #End Region

@@ -40,7 +40,7 @@ Module modMain
     Public LastKanaKind As String                   '该变量是否成对804表单使用首个标记
     Public zyStrX As Integer                        '该变量存储注音时的位置值
     Public zyStrY As Integer                        '该变量存储注音时的位置值
-    Public ZhuYiIndex As Integer                    '该变量存储注音时的ListBox索引值
+    Public ZhuYinIndex As Integer                   '该变量存储注音时的ListBox索引值
     Public HandPhAl As String                       '该变量存储读音
     Public HandFront As String                      '该变量存储注音前一个的值
     Public WordFlag As Boolean                      '该变量判断单词分离

@@ -12,7 +12,7 @@ Public Class DebugToolTests
     Public Overrides Sub Dispose()
         FileReadLong = 100
         FileReadflag = True
-        DebugModel = False
+        DebugMode = False
         MyBase.Dispose()
     End Sub
 
